@@ -1,0 +1,54 @@
+Partial Class frmNeonFlatData
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtCommNumber As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox0 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
+    Friend WithEvents picShowCartoon As System.Windows.Forms.PictureBox
+    Friend WithEvents tmrLogo As System.Windows.Forms.Timer
+    Friend WithEvents cmdAuto As System.Windows.Forms.Button
+    Friend WithEvents cmdOpenComm As System.Windows.Forms.Button
+    Friend WithEvents cmdHandShake As System.Windows.Forms.Button
+    Friend WithEvents lblCommPortNumber As System.Windows.Forms.Label
+    Friend WithEvents cmdSave As System.Windows.Forms.Button
+    Friend WithEvents cmdMerge As System.Windows.Forms.Button
+    Friend WithEvents cmdOpen As System.Windows.Forms.Button
+    Friend WithEvents lblOpenMerge As System.Windows.Forms.Label
+    Friend WithEvents lblSave As System.Windows.Forms.Label
+    Friend WithEvents cmdEnterCIDCode As System.Windows.Forms.Button
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
+    Friend WithEvents txtCIDCode As System.Windows.Forms.TextBox
+    Friend WithEvents lblCIDcodeEntry As System.Windows.Forms.Label
+    Friend WithEvents cmbCID As System.Windows.Forms.ComboBox
+    Friend WithEvents lblCIDCODEs As System.Windows.Forms.Label
+    Friend WithEvents lblCIDnumber As System.Windows.Forms.Label
+    Friend WithEvents lblFlatNumberingData As System.Windows.Forms.Label
+    Friend WithEvents lblConfigurationData As System.Windows.Forms.Label
+    Friend WithEvents cmdGetDataFromPanel0 As System.Windows.Forms.Button
+    Friend WithEvents cmdSendData As System.Windows.Forms.Button
+    Friend WithEvents cmdVerify As System.Windows.Forms.Button
+    Friend WithEvents cmdNumberOfEntries As System.Windows.Forms.Button
+    Friend WithEvents cmdClear As System.Windows.Forms.Button
+    Friend WithEvents cmdPrevious As System.Windows.Forms.Button
+    Friend WithEvents cmdNext As System.Windows.Forms.Button
+    Friend WithEvents lblInfoWindow As System.Windows.Forms.Label
+    Friend WithEvents cmdSearch As System.Windows.Forms.Button
+    Friend WithEvents cmdAutoFill As System.Windows.Forms.Button
+    Friend WithEvents txtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents lblAutoFill As System.Windows.Forms.Label
+    Friend WithEvents txtStartNumber As System.Windows.Forms.TextBox
+    Friend WithEvents txtEndNumber As System.Windows.Forms.TextBox
+    Friend WithEvents txtIncrement As System.Windows.Forms.TextBox
+    Friend WithEvents lblStartFill As System.Windows.Forms.Label
+    Friend WithEvents lblEndFill As System.Windows.Forms.Label
+    Friend WithEvents lblIncrementFill As System.Windows.Forms.Label
+    Friend WithEvents txtFlatPort0 As System.Windows.Forms.TextBox
+    Friend WithEvents lblFlatPort0 As System.Windows.Forms.Label
+    Friend WithEvents lblFlatPort1 As System.Windows.Forms.Label
+    Friend WithEvents txtFlatPort1 As System.Windows.Forms.TextBox
+End Class
