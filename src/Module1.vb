@@ -16,7 +16,7 @@ Module Module1
     Public Master As Byte
     Public PassInfo As String
     Public VersionNumber As String
-    Public TynetecMode As Byte
+    Public DrateriaMode As Byte
     Public NeonPhoneNumber As String
     Public TynetecPhoneNumber As String
     Public GoToEndOfText As Boolean
@@ -83,10 +83,10 @@ Module Module1
     Public DataHasChanged As Boolean
     Public InhibitDataHasChanged As Boolean
 
-    Public Tynetec2999EncryptCode As String
+    Public Drateria2999EncryptCode As String
     Public Neon2999EncryptCode As String
 
-    Public Tynetec_CID_Number As String
+    Public Drateria_CID_Number As String
 
 
     Public Sub CentreScreen(ByVal Mex As Object)

@@ -262,10 +262,10 @@ Partial Public Class frmNeonFlatData
 
         cmdSetPanelCID.Visible = False
 
-        ' The set-CID button only shows when Master is above 0, the system is NEON, TynetecMode is
+        ' The set-CID button only shows when Master is above 0, the system is NEON, DrateriaMode is
         ' below 1 and there are at least five CID entries.
         If Master > 0 And UCase(SystemName) = "NEON" Then
-            If TynetecMode < 1 Then
+            If DrateriaMode < 1 Then
                 If cmbCID.Items.Count >= 5 Then cmdSetPanelCID.Visible = True
             End If
         End If

@@ -251,6 +251,22 @@ done:
 
     End Sub
 
+    ''' <summary>
+    ''' Puts the recommended value of each config setting in its box and in the lblRecomend label
+    ''' beside it, then stores them in FlashData. lblRecomend5 stands beside box 6 and
+    ''' lblRecomend6 beside box 7; box 5, the speech panel I.D., has no label.
+    ''' </summary>
+    Private Sub SetDefault()
+        Dim recommended() As Integer = {5, 0, 60, 8, 5, 0, 0, 0}
+        Dim recommendLabel() As Label = {lblRecomend0, lblRecomend1, lblRecomend2, lblRecomend3, lblRecomend4, Nothing, lblRecomend5, lblRecomend6}
+        Dim counter As Integer
+        For counter = 0 To 7
+            txtConfig(counter).Text = Trim(Str(recommended(counter)))
+            If recommendLabel(counter) IsNot Nothing Then recommendLabel(counter).Text = "(" & Trim(Str(recommended(counter))) & ")"
+        Next
+        PutFlatData(DistributionNumber)
+    End Sub
+
     Private Sub chkAlphaStepThru_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkAlphaStepThru.CheckedChanged
         If InhibitDataHasChanged = False Then
             If FlatDataIsBlank() = False Then
@@ -617,7 +633,7 @@ Done:
         If cmbCID.Items.Count < 5 Then Exit Sub
         If UCase(SystemName) <> "NEON" Then Exit Sub
 
-        If TynetecMode > 0 Then Exit Sub
+        If DrateriaMode > 0 Then Exit Sub
 
         ' Both tests must pass: the port must really be open, and the comm number box must also
         ' say OPEN.

@@ -179,7 +179,7 @@ Comm1Not_OK:
 
         potIdx = 65
         Do While potIdx <= 4143
-            If Mid$(FlashData, potIdx, 1) > Chr$(0) Or Mid$(FlashData, potIdx + 1, 1) > Chr$(0) Then
+            If Mid$(FlashData, potIdx, 1) > Chr(0) Or Mid$(FlashData, potIdx + 1, 1) > Chr(0) Then
                 entries = entries + 1
             End If
             potIdx = potIdx + 2
@@ -251,7 +251,7 @@ Uh_Oh_MyFault:
         '     and continue looking
         ' once a nonzero character is found then exit FOR-loop 
         For potIdx = 65 To (65 + 2048 * 2 - 1) Step 1
-            If Mid$(FlashData, potIdx, 1) > Chr$(0) Then
+            If Mid$(FlashData, potIdx, 1) > Chr(0) Then
                 isBlank = False
                 Exit For
             End If
@@ -400,70 +400,70 @@ CIDEntryOK:
             L = Asc(Mid$(pass, 1, 1))
             L = L Xor ED2offset(0)
             L = L + 33
-            Mid$(pass, 1, 1) = Chr$(L)
+            Mid$(pass, 1, 1) = Chr(L)
             L = Asc(Mid$(pass, 2, 1))
             L = L Xor ED2offset(1)
             L = L + 33
-            Mid$(pass, 2, 1) = Chr$(L)
+            Mid$(pass, 2, 1) = Chr(L)
             L = Asc(Mid$(pass, 3, 1))
             L = L Xor ED2offset(2)
             L = L + 33
-            Mid$(pass, 3, 1) = Chr$(L)
+            Mid$(pass, 3, 1) = Chr(L)
             L = Asc(Mid$(pass, 4, 1))
             L = L Xor ED2offset(3)
             L = L + 33
-            Mid$(pass, 4, 1) = Chr$(L)
+            Mid$(pass, 4, 1) = Chr(L)
             L = Asc(Mid$(pass, 5, 1))
             L = L Xor ED2offset(4)
             L = L + 33
-            Mid$(pass, 5, 1) = Chr$(L)
+            Mid$(pass, 5, 1) = Chr(L)
             L = Asc(Mid$(pass, 6, 1))
             L = L Xor ED2offset(5)
             L = L + 33
-            Mid$(pass, 6, 1) = Chr$(L)
+            Mid$(pass, 6, 1) = Chr(L)
             L = Asc(Mid$(pass, 7, 1))
             L = L Xor ED2offset(6)
             L = L + 33
-            Mid$(pass, 7, 1) = Chr$(L)
+            Mid$(pass, 7, 1) = Chr(L)
             L = Asc(Mid$(pass, 8, 1))
             L = L Xor ED2offset(7)
             L = L + 33
-            Mid$(pass, 8, 1) = Chr$(L)
+            Mid$(pass, 8, 1) = Chr(L)
         End If
 
         If ED = "D" Then
             L = Asc(Mid$(pass, 1, 1))
             L = L - 33
             L = L Xor ED2offset(0)
-            Mid$(pass, 1, 1) = Chr$(L)
+            Mid$(pass, 1, 1) = Chr(L)
             L = Asc(Mid$(pass, 2, 1))
             L = L - 33
             L = L Xor ED2offset(1)
-            Mid$(pass, 2, 1) = Chr$(L)
+            Mid$(pass, 2, 1) = Chr(L)
             L = Asc(Mid$(pass, 3, 1))
             L = L - 33
             L = L Xor ED2offset(2)
-            Mid$(pass, 3, 1) = Chr$(L)
+            Mid$(pass, 3, 1) = Chr(L)
             L = Asc(Mid$(pass, 4, 1))
             L = L - 33
             L = L Xor ED2offset(3)
-            Mid$(pass, 4, 1) = Chr$(L)
+            Mid$(pass, 4, 1) = Chr(L)
             L = Asc(Mid$(pass, 5, 1))
             L = L - 33
             L = L Xor ED2offset(4)
-            Mid$(pass, 5, 1) = Chr$(L)
+            Mid$(pass, 5, 1) = Chr(L)
             L = Asc(Mid$(pass, 6, 1))
             L = L - 33
             L = L Xor ED2offset(5)
-            Mid$(pass, 6, 1) = Chr$(L)
+            Mid$(pass, 6, 1) = Chr(L)
             L = Asc(Mid$(pass, 7, 1))
             L = L - 33
             L = L Xor ED2offset(6)
-            Mid$(pass, 7, 1) = Chr$(L)
+            Mid$(pass, 7, 1) = Chr(L)
             L = Asc(Mid$(pass, 8, 1))
             L = L - 33
             L = L Xor ED2offset(7)
-            Mid$(pass, 8, 1) = Chr$(L)
+            Mid$(pass, 8, 1) = Chr(L)
         End If
 
 The_End:
@@ -487,28 +487,28 @@ Uh_Oh_MyFault:
 
         L = Asc(Mid$(pass, 1, 1))
         L = L Xor 33
-        Mid$(pass, 1, 1) = Chr$(L)
+        Mid$(pass, 1, 1) = Chr(L)
         L = Asc(Mid$(pass, 2, 1))
         L = L Xor 194
-        Mid$(pass, 2, 1) = Chr$(L)
+        Mid$(pass, 2, 1) = Chr(L)
         L = Asc(Mid$(pass, 3, 1))
         L = L Xor 140
-        Mid$(pass, 3, 1) = Chr$(L)
+        Mid$(pass, 3, 1) = Chr(L)
         L = Asc(Mid$(pass, 4, 1))
         L = L Xor 223
-        Mid$(pass, 4, 1) = Chr$(L)
+        Mid$(pass, 4, 1) = Chr(L)
         L = Asc(Mid$(pass, 5, 1))
         L = L Xor (43)
-        Mid$(pass, 5, 1) = Chr$(L)
+        Mid$(pass, 5, 1) = Chr(L)
         L = Asc(Mid$(pass, 6, 1))
         L = L Xor 89
-        Mid$(pass, 6, 1) = Chr$(L)
+        Mid$(pass, 6, 1) = Chr(L)
         L = Asc(Mid$(pass, 7, 1))
         L = L Xor 199
-        Mid$(pass, 7, 1) = Chr$(L)
+        Mid$(pass, 7, 1) = Chr(L)
         L = Asc(Mid$(pass, 8, 1))
         L = L Xor 21
-        Mid$(pass, 8, 1) = Chr$(L)
+        Mid$(pass, 8, 1) = Chr(L)
         EncryptDecrypt3 = pass
 
     End Function

@@ -1,0 +1,22 @@
+#!/bin/bash
+# Installs what this machine lacks, builds the program and its tests, and runs the tests under Xvfb.
+set -e
+cd "$(dirname "$0")"
+
+need=""
+command -v mono >/dev/null || need="$need mono-complete"
+command -v xvfb-run >/dev/null || need="$need xvfb xauth"
+command -v localedef >/dev/null || need="$need locales"
+if [ -n "$need" ]; then
+    apt-get update -qq
+    DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need
+fi
+# The program keeps bytes 0-255 in strings: it needs a single-byte locale.
+locale -a | grep -qi '^en_US.iso88591$' || localedef -i en_US -f ISO-8859-1 en_US.ISO-8859-1
+
+dotnet build tests/Tests.vbproj
+
+export LANG=en_US.ISO-8859-1 MONO_IOMAP=all
+xvfb-run -a -s "-screen 0 1400x900x24" \
+    mono "$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+    tests/bin/Debug/net48/Tests.dll -parallel none
