@@ -525,6 +525,80 @@ Partial Public Class frmNeonFlatData
     End Function
 
 
+    ''' <summary>
+    ''' Sets up the state every job reads, then opens the form when this PC has CID codes, or leaves it
+    ''' blocked for a code to be entered.
+    ''' </summary>
+    Private Sub frmNeonFlatData_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Dim counter As Integer
+
+        For counter = 0 To 7
+            txtFlatPort(counter) = Controls.Find("txtFlatPort" & counter, True)(0)
+            lblPort(counter) = Controls.Find("lblPort" & counter, True)(0)
+            lblSwitch(counter) = Controls.Find("lblSwitch" & counter, True)(0)
+            lblSwitchShadow(counter) = Controls.Find("lblSwitchShadow" & counter, True)(0)
+            txtConfig(counter) = Controls.Find("txtConfig" & counter, True)(0)
+            picCartoon(counter) = Controls.Find("PictureBox" & counter, True)(0)
+        Next
+        For counter = 0 To 5
+            txtEntryCode(counter) = Controls.Find("txtEntryCode" & counter, True)(0)
+        Next
+        For counter = 0 To 14
+            txtFunc(counter) = Controls.Find("txtFunc" & counter, True)(0)
+            lblFuncButton(counter) = Controls.Find("lblFuncButton" & counter, True)(0)
+        Next
+
+        StartupDir = AppDomain.CurrentDomain.BaseDirectory
+        If RightString(StartupDir, 1) <> IO.Path.DirectorySeparatorChar Then StartupDir = StartupDir & IO.Path.DirectorySeparatorChar
+        MakeDirectory(StartupDir & "Door_Panel_GUI_Files\")
+
+        SystemName = "Neon"
+        Unit_Node = "Unit"
+        FlashData = MakeString(4160, Chr(0))
+        tempFlashData = MakeString(4160, Chr(0))
+        FormatNotes()
+        Start_Command = Feed1_Start_Command
+        End_Command = Feed1_End_Command
+
+        ' The designer draws switch 0 on and the rest off; a shadow spans both positions.
+        BinarySwitchOn = lblSwitchShadow(0).Top - MarkerTopLeft.Top
+        BinarySwitchOff = lblSwitchShadow(0).Bottom - lblSwitch(0).Height - MarkerTopLeft.Top
+        BinarySwitchThreshold = (BinarySwitchOn + BinarySwitchOff) \ 2
+
+        tmrAutosize_Tick(sender, e)
+
+        Drateria_CID_Number = NumbersOnly(lblDrateria.Text)
+        Drateria2999EncryptCode = GetItemFromEncryptedList(Val(Drateria_CID_Number))
+
+        ' XORwithFingerprint reads eight characters of Fingerprint; the caption is what Enter Code
+        ' shows and copies for the user.
+        Fingerprint = GetPCfingerprint()
+        FingerPrintCaption = GetDriveSerialNumber()
+
+        tmrFlashDemoRestriction.Enabled = True
+
+        UpdateCIDlist()
+        If cmbCID.Items.Count > 0 Then
+            UnblockForm()
+        Else
+            lblBlocked.Text = "Enter A CID Code To Use This Program" & cr & cr & "Click 'Enter Code' With The Code Box Empty To See This PC's Fingerprint"
+            lblBlocked.Visible = True
+            txtCIDCode.Enabled = True
+            cmdEnterCIDCode.Enabled = True
+            ActiveControl = txtCIDCode
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' picSizeRatio fills the form at its design size, so both offsets stay near 1 unless the form
+    ''' has been scaled against its controls.
+    ''' </summary>
+    Private Sub tmrAutosize_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrAutosize.Tick
+        WidthOffSet = picSizeRatio.Width / ClientSize.Width
+        HeightOffSet = picSizeRatio.Height / ClientSize.Height
+    End Sub
+
     Private Sub frmNeonFlatData_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         GoToEndOfText = False

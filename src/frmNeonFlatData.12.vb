@@ -182,28 +182,37 @@ DoCode:
         ' The first accepted code unlocks the form. It resets to unit 1 in digital mode with
         ' defaults, and DataHasChanged is cleared so the defaults do not count as edits.
         If lblBlocked.Visible = True Then
-
-            ' In Drateria modes the code entry controls stay hidden after unlocking.
-            If DrateriaMode > 0 Then
-                Me.lblCIDcodeEntry.Visible = False
-                Me.txtCIDCode.Visible = False
-                Me.cmdEnterCIDCode.Visible = False
-            End If
-
-            Me.lblBlocked.Visible = False
-            Me.picFlatSection.Image = Nothing
-            Me.picFlatSection.SendToBack()
-            Me.picConfigSection.SendToBack()
-            Me.picTopSection.SendToBack()
-            enablecontrols()
-            DistributionNumber = 1
-            Me.radDigital.Checked = True
-            Me.radFunctional.Checked = False
-            SetDefault()
-            ShowFlatData(DistributionNumber)
-            DataHasChanged = False
-            MakeFocus(Me.cmdEnterCIDCode)
+            UnblockForm()
         End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Opens the blocked form, as the first accepted code does, and as the start does when this PC
+    ''' has codes already.
+    ''' </summary>
+    Private Sub UnblockForm()
+
+        ' In Drateria modes the code entry controls stay hidden after unlocking.
+        If DrateriaMode > 0 Then
+            Me.lblCIDcodeEntry.Visible = False
+            Me.txtCIDCode.Visible = False
+            Me.cmdEnterCIDCode.Visible = False
+        End If
+
+        Me.lblBlocked.Visible = False
+        Me.picFlatSection.Image = Nothing
+        Me.picFlatSection.SendToBack()
+        Me.picConfigSection.SendToBack()
+        Me.picTopSection.SendToBack()
+        enablecontrols()
+        DistributionNumber = 1
+        Me.radDigital.Checked = True
+        Me.radFunctional.Checked = False
+        SetDefault()
+        ShowFlatData(DistributionNumber)
+        DataHasChanged = False
+        MakeFocus(Me.cmdEnterCIDCode)
 
     End Sub
 

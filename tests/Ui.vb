@@ -43,12 +43,13 @@ Friend Module Ui
         Dim app = WindowsApplication1.My.MyProject.Application
         Dim appType As Type = app.GetType().BaseType
         If WindowsApplication1.My.MyProject.Forms.m_frmNeonFlatData IsNot Nothing Then
-            WindowsApplication1.My.MyProject.Forms.m_frmNeonFlatData.Hide()
-            WindowsApplication1.My.MyProject.Forms.m_frmNeonFlatData = Nothing
+            WindowsApplication1.My.MyProject.Forms.m_frmNeonFlatData.Dispose()
         End If
         app.GetType().GetMethod("OnCreateMainForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(app, Nothing)
         Dim form As frmNeonFlatData = appType.GetProperty("MainForm", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(app)
         form.Show()
+        ' Xvfb has no window manager to activate the window, so the test raises Activated.
+        GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {EventArgs.Empty})
         Pump(300)
         Return form
     End Function
