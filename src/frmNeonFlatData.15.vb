@@ -516,7 +516,7 @@ done:
 
     End Sub
 
-    Private Sub chkAntiTailGate_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkAntiTailGate.CheckedChanged
+    Private Sub chkAntiTailGate_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkAntiTailGate.CheckedChanged, chkFuncNumbersDisplayed.CheckedChanged, chkSingleButton.CheckedChanged
         If InhibitDataHasChanged = False Then
             If FlatDataIsBlank() = False Then
                 DataHasChanged = True

@@ -55,6 +55,40 @@ Friend Module Ui
     End Function
 
     ''' <summary>
+    ''' Starts the program and puts it in the state an accepted CID code leaves: a code in the list
+    ''' and the form's own unlock steps run.
+    ''' </summary>
+    Public Function StartUnlocked() As frmNeonFlatData
+        Dim form As frmNeonFlatData = StartProgram()
+        form.cmbCID.Items.Add("0001")
+        form.cmbCID.Text = "0001"
+        CallHidden(form, "UnblockForm")
+        Return form
+    End Function
+
+    Public Function CallHidden(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
+    End Function
+
+    ''' <summary>
+    ''' Types keys into a box as the keyboard does: each key goes through KeyPress and lands in the
+    ''' box unless a handler takes it.
+    ''' </summary>
+    Public Sub TypeInto(ByVal box As TextBox, ByVal keys As String)
+        For Each key As Char In keys
+            Dim press As New KeyPressEventArgs(key)
+            CallHidden(box, "OnKeyPress", press)
+            If Not press.Handled Then
+                box.Text = If(press.KeyChar = vbBack, Left(box.Text, Math.Max(0, Len(box.Text) - 1)), box.Text & press.KeyChar)
+            End If
+        Next
+    End Sub
+
+    Public Sub MouseDownOn(ByVal target As Control)
+        CallHidden(target, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
+    End Sub
+
+    ''' <summary>
     ''' Lets the message loop run, timers included, for about the given time.
     ''' </summary>
     Public Sub Pump(ByVal milliseconds As Integer)
