@@ -7,6 +7,7 @@ need=""
 command -v mono >/dev/null || need="$need mono-complete"
 command -v xvfb-run >/dev/null || need="$need xvfb xauth"
 command -v localedef >/dev/null || need="$need locales"
+command -v gcc >/dev/null || need="$need gcc libc6-dev"
 if [ -n "$need" ]; then
     apt-get update -qq
     DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need
@@ -15,8 +16,10 @@ fi
 locale -a | grep -qi '^en_US.iso88591$' || localedef -i en_US -f ISO-8859-1 en_US.ISO-8859-1
 
 dotnet build tests/Tests.vbproj
+# Lets Mono's SerialPort open the door panel stand-in's pseudo-terminal.
+gcc -shared -fPIC -o stubs/panel/ptymodem.so stubs/panel/ptymodem.c -ldl
 
 export LANG=en_US.ISO-8859-1 MONO_IOMAP=all
 xvfb-run -a -s "-screen 0 1400x900x24" \
-    mono "$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+    env LD_PRELOAD="$PWD/stubs/panel/ptymodem.so" mono "$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
     tests/bin/Debug/net48/Tests.dll -parallel none

@@ -450,11 +450,13 @@ Main:
 
     ''' <summary>
     ''' Each tick resets the interval to 1000 ms. The 2000 or 100 ms set below therefore only delays
-    ''' the next tick once.
+    ''' the next tick once. Test Comms handshakes on tmrHandShake and goes on handshaking; a get or a
+    ''' send handshakes on its own timer first and then hands over to tmrGetData or tmrSendData.
     ''' </summary>
-    Private Sub tmrHandShake_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrHandShake.Tick
+    Private Sub tmrHandShake_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrHandShake.Tick, tmrGetDataHandshake.Tick, tmrSendHandshake.Tick
+        Dim handshakeTimer As System.Windows.Forms.Timer = sender
         If tmrAnimateHandshake.Enabled Then Exit Sub
-        tmrHandShake.Interval = 1000
+        handshakeTimer.Interval = 1000
         Dim inputData As String
         Dim localminicid As String = cmbCID.Text
         localminicid = Trim(localminicid)
@@ -471,10 +473,10 @@ Main:
         End If
 
         If CheckCIDandAutoCorrectCID(inputData) Then
-            tmrHandShake.Enabled = 0
-            tmrHandShake.Interval = 2000
+            handshakeTimer.Enabled = 0
+            handshakeTimer.Interval = 2000
             attempts = 0
-            tmrHandShake.Enabled = 1
+            handshakeTimer.Enabled = 1
             Exit Sub
         End If
 
@@ -495,8 +497,15 @@ Main:
             lblInfoWindow.BackColor = colorBLACK.BackColor
             lblInfoWindow.Refresh()
             ClearCommBuffer()
-            tmrHandShake.Interval = 100
+            handshakeTimer.Interval = 100
             ShowHandShake(True)
+            If handshakeTimer Is tmrGetDataHandshake Then
+                handshakeTimer.Enabled = False
+                tmrGetData.Enabled = True
+            ElseIf handshakeTimer Is tmrSendHandshake Then
+                handshakeTimer.Enabled = False
+                tmrSendData.Enabled = True
+            End If
             Exit Sub
         End If
         ' After a send, the next three ticks only wait for a reply, and the fourth clears the

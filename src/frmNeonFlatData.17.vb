@@ -111,6 +111,54 @@ Partial Public Class frmNeonFlatData
 
 #End Region
 
+#Region " COMMS "
+
+    ''' <summary>
+    ''' Test Comms: handshakes with the panel on tmrHandShake until clicked again.
+    ''' </summary>
+    Private Sub cmdHandShake_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHandShake.Click
+        If tmrHandShake.Enabled Then
+            tmrHandShake.Enabled = False
+            ShowHandShake(False)
+            lblProtocol.Text = ""
+            enablecontrols()
+            Exit Sub
+        End If
+        If MySerialPort1.IsOpen = False Or InStr(UCase(txtCommNumber.Text), "OPEN") = 0 Then
+            PlaySound("attention.wav")
+            MsgBox("Comm Port NOT Open", MsgBoxStyle.Information, SystemName)
+            Exit Sub
+        End If
+        disablecontrols()
+        cmdHandShake.Enabled = True
+        cmdHandShake.BackColor = colorCANCEL.BackColor
+        attempts = 0
+        WaitReceiveCount = 0
+        ClearCommBuffer()
+        tmrHandShake.Interval = 1
+        tmrHandShake.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Alternates the two handshake pictures for the count ShowHandShake(True) sets, then ends the
+    ''' animation that tmrGetData and tmrSendData wait for.
+    ''' </summary>
+    Private Sub tmrAnimateHandshake_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrAnimateHandshake.Tick
+        HandshakeAnimationCount = HandshakeAnimationCount - 1
+        If HandshakeAnimationCount < 1 Then
+            ShowHandShake(False)
+            Exit Sub
+        End If
+        If HandshakeAnimationCount And 1 Then
+            picShowHandshake.Image = picHandshake1.Image
+        Else
+            picShowHandshake.Image = picHandshake2.Image
+        End If
+        picShowHandshake.Visible = True
+    End Sub
+
+#End Region
+
 #Region " TIMERS "
 
     ''' <summary>

@@ -79,6 +79,9 @@ Partial Public Class frmNeonFlatData
                 Exit For
             End If
         Next i
+        ' Mono lists /dev paths and opens a port name as a path, so COMn is there as a link in the
+        ' working folder.
+        If Not doesItExist Then doesItExist = IO.File.Exists(pass)
 DoneDPE:
         On Error GoTo 0
         DoesPortExist = doesItExist
