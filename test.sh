@@ -8,12 +8,20 @@ command -v mono >/dev/null || need="$need mono-complete"
 command -v xvfb-run >/dev/null || need="$need xvfb xauth"
 command -v localedef >/dev/null || need="$need locales"
 command -v gcc >/dev/null || need="$need gcc libc6-dev"
+command -v cupsd >/dev/null || need="$need cups printer-driver-cups-pdf"
+command -v pdftotext >/dev/null || need="$need poppler-utils"
 if [ -n "$need" ]; then
     apt-get update -qq
     DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need
 fi
 # The program keeps bytes 0-255 in strings: it needs a single-byte locale.
 locale -a | grep -qi '^en_US.iso88591$' || localedef -i en_US -f ISO-8859-1 en_US.ISO-8859-1
+
+# The printer: CUPS with its PDF printer, whose pages land in ~/PDF.
+pgrep -x cupsd >/dev/null || cupsd
+for wait in $(seq 20); do lpstat -r >/dev/null 2>&1 && break; sleep 0.5; done
+lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd -E
+lpadmin -d PDF
 
 dotnet build tests/Tests.vbproj
 # Lets Mono's SerialPort open the door panel stand-in's pseudo-terminal.

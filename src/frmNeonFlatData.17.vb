@@ -159,6 +159,86 @@ Partial Public Class frmNeonFlatData
 
 #End Region
 
+#Region " PRINTING "
+
+    ''' <summary>
+    ''' Prints MasterTextToPrint a page at a time: fixed-pitch text whose lines end in cr, each page
+    ''' ended by vbFormFeed. Flag_Print_Distribution_Map, the job that has no page header, asks for
+    ''' the distribution map instead.
+    ''' </summary>
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        ' The page is drawn in points, with fonts sized in page units: Mono's printer surface draws
+        ' text in points whatever the page unit. The margins come in hundredths of an inch.
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim area As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+        If PrintCompanyLogo Then e.Graphics.DrawImage(picCompanyLogoForPrinting.Image, LogoXpos, LogoYpos)
+        If MasterTextToPrint = Flag_Print_Distribution_Map Then
+            e.HasMorePages = PrintDistributionMap(e.Graphics, area)
+            Exit Sub
+        End If
+
+        Dim pageEnd As Integer = InStr(MasterTextToPrint, vbFormFeed)
+        If pageEnd = 0 Then pageEnd = Len(MasterTextToPrint) + 1
+        Dim page As String = LeftString(MasterTextToPrint, pageEnd - 1)
+        MasterTextToPrint = Mid(MasterTextToPrint, pageEnd + 1)
+
+        ' The page gets the largest monospaced font, up to 10 points, in which it fits the margins.
+        Dim fitted As SizeF
+        Using probe As New Font(FontFamily.GenericMonospace, 10, FontStyle.Regular, GraphicsUnit.World)
+            fitted = e.Graphics.MeasureString(page, probe)
+        End Using
+        Using pageFont As New Font(FontFamily.GenericMonospace, 10 * Math.Min(1, Math.Min(area.Width / fitted.Width, area.Height / fitted.Height)), FontStyle.Regular, GraphicsUnit.World)
+            e.Graphics.DrawString(page, pageFont, Brushes.Black, area.Location)
+        End Using
+        e.HasMorePages = Trim(Replace(Replace(MasterTextToPrint, cr, ""), vbFormFeed, "")) > ""
+    End Sub
+
+    ''' <summary>
+    ''' Draws the units that hold flats as a map: the door panel feeds a bus, and each unit hangs
+    ''' off it with its location and the flats on its eight ports. A page full of units asks for
+    ''' another, which goes on from the next unit.
+    ''' </summary>
+    Private Function PrintDistributionMap(ByVal page As Graphics, ByVal area As RectangleF) As Boolean
+        Static firstUnit As Integer = 1
+        Const RowHeight As Single = 32
+        Dim unit, port As Integer
+        Dim high, low As String
+        Dim top As Single = area.Top
+        Dim cellWidth As Single = (area.Width - 115) / 8
+        Dim cell As RectangleF
+        Dim centred As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center}
+
+        Using titleFont As New Font(FontFamily.GenericSansSerif, 12, FontStyle.Bold, GraphicsUnit.World), textFont As New Font(FontFamily.GenericSansSerif, 7, FontStyle.Regular, GraphicsUnit.World)
+            page.DrawString("Door Panel Distribution " & Unit_Node & " Map", titleFont, Brushes.Black, area.Left, top)
+            top = top + 24
+            page.DrawRectangle(Pens.Black, area.Left, top, 65, 18)
+            page.DrawString("Door Panel", textFont, Brushes.Black, New RectangleF(area.Left, top, 65, 18), centred)
+            top = top + 18
+            For unit = firstUnit To 255
+                If Mid(FlashData, unit * 16 + 49, 16) = MakeString(16, Chr(0)) Then Continue For
+                If top + RowHeight > area.Bottom Then
+                    firstUnit = unit
+                    Return True
+                End If
+                page.DrawLine(Pens.Black, area.Left + 7, top, area.Left + 7, top + RowHeight / 2)
+                page.DrawLine(Pens.Black, area.Left + 7, top + RowHeight / 2, area.Left + 14, top + RowHeight / 2)
+                page.DrawString(Unit_Node & " " & unit & cr & LeftString(Trim(DistributionLocation(unit)), 30), textFont, Brushes.Black, New RectangleF(area.Left + 16, top + 4, 97, RowHeight - 8))
+                For port = 0 To 7
+                    ConvertByteTo2Dig(Asc(Mid(FlashData, unit * 16 + 49 + port * 2, 1)), high)
+                    ConvertByteTo2Dig(Asc(Mid(FlashData, unit * 16 + 50 + port * 2, 1)), low)
+                    cell = New RectangleF(area.Left + 115 + port * cellWidth, top + 7, cellWidth, RowHeight - 14)
+                    page.DrawRectangle(Pens.Black, cell.X, cell.Y, cell.Width, cell.Height)
+                    page.DrawString(If(RemoveLeadingZeros(high & low) > "", RemoveLeadingZeros(high & low), "----"), textFont, Brushes.Black, cell, centred)
+                Next
+                top = top + RowHeight
+            Next
+        End Using
+        firstUnit = 1
+        Return False
+    End Function
+
+#End Region
+
 #Region " TIMERS "
 
     ''' <summary>

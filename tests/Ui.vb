@@ -24,6 +24,12 @@ Friend Module Ui
             loopThread.SetApartmentState(ApartmentState.STA)
             loopThread.Start()
             ready.WaitOne()
+            ' The loop ends itself when the test domain unloads: aborting it inside Mono's X11 loop
+            ' can hang the run.
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                                 host.Invoke(New MethodInvoker(AddressOf Application.ExitThread))
+                                                                 loopThread.Join(5000)
+                                                             End Sub
         End If
         Dim failure As Exception = Nothing
         host.Invoke(New MethodInvoker(Sub()
@@ -87,6 +93,20 @@ Friend Module Ui
     Public Sub MouseDownOn(ByVal target As Control)
         CallHidden(target, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
     End Sub
+
+    Public Sub MouseUpOn(ByVal target As Control)
+        CallHidden(target, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
+    End Sub
+
+    ''' <summary>
+    ''' Answers a file dialog with a path, as a user types it and clicks its button.
+    ''' </summary>
+    Public Function ChooseFile(ByVal fileDialog As FileDialog, ByVal path As String) As Action(Of Form)
+        Return Sub(dialog)
+                   fileDialog.FileName = path
+                   dialog.DialogResult = DialogResult.OK
+               End Sub
+    End Function
 
     ''' <summary>
     ''' Lets the message loop run, timers included, for about the given time.
