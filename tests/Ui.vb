@@ -99,12 +99,14 @@ Friend Module Ui
     End Sub
 
     ''' <summary>
-    ''' Answers a file dialog with a path, as a user types it and clicks its button.
+    ''' Answers a file dialog with a path, as a user types it into the dialog's file name box and
+    ''' clicks its Open or Save button (Mono's dialog holds both in private fields).
     ''' </summary>
     Public Function ChooseFile(ByVal fileDialog As FileDialog, ByVal path As String) As Action(Of Form)
         Return Sub(dialog)
-                   fileDialog.FileName = path
-                   dialog.DialogResult = DialogResult.OK
+                   Dim part = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fileDialog)
+                   CType(part("fileNameComboBox"), ComboBox).Text = path
+                   CType(part("openSaveButton"), Button).PerformClick()
                End Sub
     End Function
 
