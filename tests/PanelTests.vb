@@ -146,6 +146,35 @@ Public Class PanelTests
     End Sub
 
     <Fact>
+    Public Sub SetPanelCIDInMasterModeGivesThePanelTheChosenCID()
+        Using New DoorPanelStandIn(Port, "0001")
+            Ui.Run(Sub()
+                       Dim form As frmNeonFlatData = Ui.StartUnlocked()
+                       For Each code As String In {"0002", "0003", "0004", "0005"}
+                           form.cmbCID.Items.Add(code)
+                       Next
+                       OpenPort(form)
+                       Module1.Master = 1
+                       Try
+                           Ui.CallHidden(form, "enablecontrols")
+                           Dim status As String = ""
+                           Ui.Answering(Sub() form.cmdSetPanelCID.PerformClick(),
+                                        Sub(dialog)
+                                            dialog.Controls("cmbNewCID").Text = "0004"
+                                            CType(dialog.Controls("cmdSetCID"), Button).PerformClick()
+                                            status = dialog.Controls("lblStatus").Text
+                                            dialog.Close()
+                                        End Sub)
+                           Assert.Equal("Panel CID Set To 0004", status)
+                           Assert.Equal("0004", form.cmbCID.Text)
+                       Finally
+                           Module1.Master = 0
+                       End Try
+                   End Sub)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PanelButtonsSayTheCommPortIsNotOpen()
         Ui.Run(Sub()
                    Dim form As frmNeonFlatData = Ui.StartUnlocked()
