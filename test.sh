@@ -2,6 +2,7 @@
 # Installs what this machine lacks, builds the program and its tests, and runs the tests under Xvfb.
 set -e
 cd "$(dirname "$0")"
+export PATH="$PATH:/usr/sbin:/sbin"
 
 need=""
 command -v mono >/dev/null || need="$need mono-complete"

@@ -4,7 +4,7 @@
 ''' </summary>
 Friend Module PrintedPages
 
-    Private ReadOnly Folder As String = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+    Private ReadOnly Folder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
 
     Public Sub Clear()
         If IO.Directory.Exists(Folder) Then
