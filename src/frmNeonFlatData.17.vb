@@ -202,7 +202,7 @@ Partial Public Class frmNeonFlatData
         Static firstUnit As Integer = 1
         Const RowHeight As Single = 32
         Dim unit, port As Integer
-        Dim high, low As String
+        Dim high, low, flat As String
         Dim top As Single = area.Top
         Dim cellWidth As Single = (area.Width - 115) / 8
         Dim cell As RectangleF
@@ -228,7 +228,8 @@ Partial Public Class frmNeonFlatData
                     ConvertByteTo2Dig(Asc(Mid(FlashData, unit * 16 + 50 + port * 2, 1)), low)
                     cell = New RectangleF(area.Left + 115 + port * cellWidth, top + 7, cellWidth, RowHeight - 14)
                     page.DrawRectangle(Pens.Black, cell.X, cell.Y, cell.Width, cell.Height)
-                    page.DrawString(If(RemoveLeadingZeros(high & low) > "", RemoveLeadingZeros(high & low), "----"), textFont, Brushes.Black, cell, centred)
+                    flat = RemoveLeadingZeros(high & low)
+                    page.DrawString(If(flat > "", flat, "----"), textFont, Brushes.Black, cell, centred)
                 Next
                 top = top + RowHeight
             Next
@@ -250,8 +251,9 @@ Partial Public Class frmNeonFlatData
     End Sub
 
     Private Sub tmrTimeOfYear_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrTimeOfYear.Tick
-        picXmas.Visible = (WhatTimeOfYearIsIt() = 1)
-        picHalloween.Visible = (WhatTimeOfYearIsIt() = 2)
+        Dim timeOfYear As Byte = WhatTimeOfYearIsIt()
+        picXmas.Visible = (timeOfYear = 1)
+        picHalloween.Visible = (timeOfYear = 2)
     End Sub
 
     ''' <summary>
