@@ -570,10 +570,10 @@ Partial Public Class frmNeonFlatData
         Drateria_CID_Number = NumbersOnly(lblDrateria.Text)
         Drateria2999EncryptCode = GetItemFromEncryptedList(Val(Drateria_CID_Number))
 
-        ' XORwithFingerprint reads eight characters of Fingerprint; the caption is what Enter Code
-        ' shows and copies for the user.
+        ' XORwithFingerprint reads eight characters of Fingerprint; Enter Code shows and copies the
+        ' same value for the user.
         Fingerprint = GetPCfingerprint()
-        FingerPrintCaption = GetDriveSerialNumber()
+        FingerPrintCaption = Fingerprint
 
         tmrFlashDemoRestriction.Enabled = True
 

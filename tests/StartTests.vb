@@ -27,8 +27,8 @@ Public Class StartTests
                    Dim form As frmNeonFlatData = Ui.StartProgram()
                    form.txtCIDCode.Text = ""
                    Dim dialogs = Ui.Answering(Sub() form.cmdEnterCIDCode.PerformClick(), Ui.OK)
-                   Assert.Equal({"Fingerprint = " & Module1.GetDriveSerialNumber()}, dialogs)
-                   Assert.Equal(Module1.GetDriveSerialNumber(), Clipboard.GetText())
+                   Assert.Equal({"Fingerprint = " & Module1.Fingerprint}, dialogs)
+                   Assert.Equal(Module1.Fingerprint, Clipboard.GetText())
                End Sub)
     End Sub
 
