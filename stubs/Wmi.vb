@@ -1,7 +1,9 @@
 ' Stand-in for Windows' WMI, which CpuId reaches through GetObject("winmgmts:...") to read each
 ' processor's ProcessorId. This GetObject shadows the Visual Basic run-time's, which cannot create
 ' the ActiveX component here; ExecQuery answers Win32_Processor from /proc/cpuinfo, building each
-' id as Windows does: the CPUID feature flags (EDX) then the signature (EAX), in hex.
+' id as Windows does: the feature flags then the signature, in 16 hex digits. On x86 these are
+' CPUID's EDX and EAX; on Arm the features are 0 and the signature is packed as the MIDR register
+' holds it: implementer in bits 31-24, variant 23-20, architecture 19-16, part 15-4, revision 3-0.
 Public Module Wmi
 
     Public Function GetObject(ByVal PathName As String) As Object
@@ -28,6 +30,10 @@ Public Class WmiService
     End Function
 
     Private Shared Function Signature(ByVal fields As Dictionary(Of String, String)) As Long
+        If fields.ContainsKey("CPU implementer") Then
+            Return Convert.ToInt64(fields("CPU implementer"), 16) * &H1000000 + Convert.ToInt64(fields("CPU variant"), 16) * &H100000 _
+                + Val(fields("CPU architecture")) * &H10000 + Convert.ToInt64(fields("CPU part"), 16) * &H10 + Val(fields("CPU revision"))
+        End If
         Dim family As Long = Val(fields("cpu family"))
         Dim model As Long = Val(fields("model"))
         Dim baseFamily As Long = Math.Min(family, 15)
@@ -35,6 +41,7 @@ Public Class WmiService
     End Function
 
     Private Shared Function Features(ByVal fields As Dictionary(Of String, String)) As Long
+        If Not fields.ContainsKey("flags") Then Return 0
         Dim flags() As String = Split(fields("flags"))
         Dim bit As Integer
         For bit = 0 To EdxFlags.Length - 1
