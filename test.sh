@@ -19,8 +19,10 @@ fi
 locale -a | grep -qi '^en_US.iso88591$' || localedef -i en_US -f ISO-8859-1 en_US.ISO-8859-1
 
 # The printer: CUPS with its PDF printer, whose pages land in ~/PDF.
-pgrep -x cupsd >/dev/null || cupsd
-for wait in $(seq 20); do lpstat -r >/dev/null 2>&1 && break; sleep 0.5; done
+# lpstat -r answers 0 either way, and a cupsd left defunct still matches pgrep: ask the scheduler.
+running() { LC_ALL=C lpstat -r 2>/dev/null | grep -qx 'scheduler is running'; }
+running || cupsd
+for wait in $(seq 20); do running && break; sleep 0.5; done
 lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd -E
 lpadmin -d PDF
 
