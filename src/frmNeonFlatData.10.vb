@@ -89,7 +89,7 @@ Partial Public Class frmNeonFlatData
         pad = MakeString((4 - Len(pad)), "0") & pad
         ' A transfer number of zero cannot act as a transfer switch, so that flag is cleared
         ' before bit 6 is set.
-        If Val(pad) = 0 Then chkUseOffRestAsTransferSwitch.Checked = False
+        If Val("&H" & pad) = 0 Then chkUseOffRestAsTransferSwitch.Checked = False
         If chkUseOffRestAsTransferSwitch.Checked Then temp = temp + &H40S
 
         If chkAlphaStepThru.Checked Then temp = temp + &H80S

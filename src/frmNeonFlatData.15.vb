@@ -198,8 +198,10 @@ Partial Public Class frmNeonFlatData
             PlaySound("attention.wav")
             MsgBox("NO Transfer Number Set", MsgBoxStyle.Exclamation, SystemName)
             ' Unticking here raises CheckedChanged again. That nested call takes the Else branch
-            ' and exits, so the prompt never runs twice.
+            ' and exits, so the prompt never runs twice. Storing the screen again clears bit &H40,
+            ' which PutFlatData above set from the ticked box.
             chkUseOffRestAsTransferSwitch.Checked = False
+            PutFlatData(DistributionNumber)
             GoTo done
         End If
 

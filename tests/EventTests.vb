@@ -65,6 +65,26 @@ Public Class EventTests
     End Sub
 
     <Fact>
+    Public Sub OffRestTransferSwitchIsStoredOnlyWithATransferNumber()
+        Ui.Run(Sub()
+                   Dim form As frmNeonFlatData = Ui.StartUnlocked()
+                   Dim switchBit = Function() Asc(Mid(Module1.FlashData, 2, 1)) And &H40
+
+                   Ui.TypeInto(form.txtTrans, "FFFF")
+                   Dim refusal = Ui.Answering(Sub() form.chkUseOffRestAsTransferSwitch.Checked = True, Ui.OK)
+                   Assert.Equal({"NO Transfer Number Set"}, refusal)
+                   Assert.False(form.chkUseOffRestAsTransferSwitch.Checked)
+                   Assert.Equal(0, switchBit())
+
+                   Ui.TypeInto(form.txtTrans, "A")
+                   Ui.Answering(Sub() form.chkUseOffRestAsTransferSwitch.Checked = True, Ui.Yes)
+                   Ui.CallHidden(form, "PutFlatData", Module1.DistributionNumber)
+                   Assert.True(form.chkUseOffRestAsTransferSwitch.Checked)
+                   Assert.Equal(&H40, switchBit())
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SwitchesMoveToTheUnitTheySpellAndAllOffIsRefused()
         Ui.Run(Sub()
                    Dim form As frmNeonFlatData = Ui.StartUnlocked()
