@@ -31,9 +31,12 @@ Partial Public Class frmNeonFlatData
             txt = txt & "A New File?" & cr
             PlaySound("attention.wav")
             response = MessageBox.Show(txt, SystemName, MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            ' 6 is DialogResult.Yes. Choosing to save abandons the open, so the user can save
-            ' first.
-            If response = 6 Then Exit Sub
+            ' 6 is DialogResult.Yes. Choosing to save abandons the open or merge, so the user can
+            ' save first.
+            If response = 6 Then
+                MergeFlag = False
+                Exit Sub
+            End If
 
         End If
         errmsg = ""

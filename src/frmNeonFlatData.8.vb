@@ -219,7 +219,7 @@ Partial Public Class frmNeonFlatData
         If radFunctional.Checked = True Then
             ' Every non-empty function number must appear somewhere in the flat data. Otherwise no
             ' port is assigned to it.
-            For SearchIndex = 33 To 59 Step 2
+            For SearchIndex = 33 To 61 Step 2
                 FuncDup = False
                 FunctionTxt = Mid(FlashData, SearchIndex, 2)
                 If FunctionTxt > FlatDataByte Then

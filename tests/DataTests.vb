@@ -57,6 +57,11 @@ Public Class DataTests
                    Assert.Equal("101", form.txtFlatPort0.Text)
                    Assert.Equal("300", form.txtFlatPort1.Text)
                    Assert.True(Module1.DataHasChanged)
+
+                   ' Choosing to save first leaves the merge, and the next Open is a plain open.
+                   Ui.Answering(Sub() form.cmdMerge.PerformClick(), Ui.Yes)
+                   Dim openPrompt = Ui.Answering(Sub() form.cmdOpen.PerformClick(), Ui.Yes)
+                   Assert.Contains("Before You 'OPEN'", openPrompt.Single())
                End Sub)
     End Sub
 
@@ -102,7 +107,7 @@ Public Class DataTests
     End Sub
 
     <Fact>
-    Public Sub NumberOfEntriesCountsFlatsAndDuplicatesAreReportedAndStopASave()
+    Public Sub NumberOfEntriesCountsFlatsAndDuplicatesOrUnconnectedFunctionNumbersStopASave()
         Ui.Run(Sub()
                    Dim form As frmNeonFlatData = Ui.StartUnlocked()
                    Assert.Equal({"NO Flat Numbers Entered"}, Ui.Answering(Sub() form.cmdNumberOfEntries.PerformClick(), Ui.OK))
@@ -114,6 +119,12 @@ Public Class DataTests
                    Dim duplicate = Ui.Answering(Sub() form.cmdSave.PerformClick(), Ui.OK, Ui.OK)
                    Assert.Contains("DUPLICATE FLAT NUMBER ENTRIES", duplicate.Single())
                    Assert.Equal("101", form.txtSearch.Text)
+
+                   form.txtFlatPort3.Text = "104"
+                   Ui.Answering(Sub() form.radFunctional.PerformClick(), Ui.OK)
+                   form.txtFunc14.Text = "102"
+                   Dim unconnected = Ui.Answering(Sub() form.cmdSave.PerformClick())
+                   Assert.Contains("Functional Number (102), Has NOT Been Entered", unconnected.First())
                End Sub)
     End Sub
 
