@@ -1082,7 +1082,8 @@ Module Module1
 
     Public Sub SaveFile(ByVal filename As String, ByVal filedata As String, ByRef testforerror As String)
         ' Writes one byte per character from Asc, which OpenFile reads back through Chr. Empty
-        ' data leaves an empty file. HideFile runs on both the success path and the error path.
+        ' data leaves an empty file. The file is closed and HideFile runs on both the success path
+        ' and the error path.
         On Error GoTo 1
         testforerror = ""
         Dim passSorceFile As String = filename
@@ -1098,6 +1099,7 @@ Module Module1
         f.Write(w, 0, w.Length)
         f.Close()
 0:
+        If f IsNot Nothing Then f.Close()
         On Error GoTo 0
         HideFile(filename, True)
         Exit Sub

@@ -196,7 +196,7 @@ Partial Public Class frmNeonFlatData
             End If
 
             '**********************************************************************************************
-            CommissioningNumberOfPages = Trim$(Str$(GetNumberOfPagesFromLines(TempNum1, 50)))
+            CommissioningNumberOfPages = Trim$(Str$(GetNumberOfPagesFromLines(TempNum1, 40)))
             ' The flat count appears in the heading of every commissioning page.
             CommissioningNumberOfFlats = "Number Of Flats = " & Trim$(Str$(TempNum1))
             '**********************************************************************************************

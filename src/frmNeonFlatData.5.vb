@@ -617,8 +617,8 @@ Partial Public Class frmNeonFlatData
         'This will simulate a standard VB6 Printer object.
         MasterTextToPrint = TextToPrint
         Dim sx As String = ""
-        ' Any error while printing jumps to L1, which resumes at L0. MasterTextToPrint is then
-        ' cleared on both the success and the error path, and no message is shown.
+        ' Any error while printing jumps to L1, which shows it and resumes at L0. MasterTextToPrint
+        ' is then cleared on both the success and the error path.
         On Error GoTo L1
         Me.PrintDocument1.Print()
 L0:
@@ -627,6 +627,8 @@ L0:
         Exit Sub
 
 L1:
+        PlaySound("attention.wav")
+        MsgBox(ErrorToString(), MsgBoxStyle.Exclamation, SystemName)
         Resume L0
     End Sub
     Private Sub BringOutFunctional()
