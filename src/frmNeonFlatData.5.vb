@@ -627,8 +627,9 @@ L0:
         Exit Sub
 
 L1:
+        sx = ErrorToString()
         PlaySound("attention.wav")
-        MsgBox(ErrorToString(), MsgBoxStyle.Exclamation, SystemName)
+        MsgBox(sx, MsgBoxStyle.Exclamation, SystemName)
         Resume L0
     End Sub
     Private Sub BringOutFunctional()
