@@ -136,6 +136,8 @@ Public Class EventTests
                                   colours.Add(form.cmdNotes.BackColor)
                                   Return colours.Count > 1
                               End Function, 5, "cmdNotes to flash")
+                   ' The demo label's timer ticks every 500 ms, out of step with the notes timer.
+                   Ui.Pump(600)
                    Assert.True(form.lblDemoMode.Visible)
                    Assert.True(form.lblSingleButton.Visible)
                End Sub)
