@@ -39,7 +39,6 @@ Module Module1
     Public ConfigOnlyFlag As Boolean
     Public blankchip As Boolean
     Public MergeFlag As Boolean
-    Public Const MAX_PORTS As Integer = 128
     Public Unit_Node As String
 
 
@@ -387,7 +386,7 @@ Module Module1
         For xx = 1 To Len(pass)
             passy = Mid(pass, xx, 1)
             If passy = vbCr Then passy = ", "
-            If passy > Chr(13) And passy < Chr(MAX_PORTS) Then
+            If passy > Chr(13) And passy < Chr(128) Then
                 passX = passX & passy
             End If
         Next

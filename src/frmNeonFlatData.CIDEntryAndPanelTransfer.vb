@@ -360,7 +360,7 @@ DoCode:
         ' ticks collect the reply.
         If xcount = 0 Then
             xcount = 1
-            tempX = CStr(Me.cmbCID.Text)
+            tempX = Me.cmbCID.Text
             tempX = Trim(tempX)
             ' The panel expects exactly 4 characters for the CID. Any other length is sent as
             ' "----".
@@ -615,7 +615,7 @@ ErrorHand:
                 Me.lblInfoWindow.Text = tempInfo
                 Me.lblInfoWindow.BackColor = Me.colorBLACK.BackColor
             End If
-            tempX = CStr(Me.cmbCID.Text)
+            tempX = Me.cmbCID.Text
             tempX = Trim(tempX)
             If Len(tempX) <> 4 Then
                 tempX = "----"

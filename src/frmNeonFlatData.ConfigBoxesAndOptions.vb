@@ -6,7 +6,7 @@ Partial Public Class frmNeonFlatData
 
         ' Only digits and Backspace get through. UCase above has no effect on digits but keeps the
         ' handler in step with the hex boxes.
-        If InStr("1234567890" & Chr(Keys.Back), e.KeyChar) = 0 Then
+        If InStr("1234567890" & vbBack, e.KeyChar) = 0 Then
             e.Handled = True
         End If
 
@@ -73,7 +73,7 @@ Partial Public Class frmNeonFlatData
     Private Sub txtTrans_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTrans.KeyPress
         e.KeyChar = UCase(e.KeyChar)
 
-        If InStr("1234567890ABCDEF" & Chr(Keys.Back), e.KeyChar) = 0 Then
+        If InStr("1234567890ABCDEF" & vbBack, e.KeyChar) = 0 Then
             e.Handled = True
         End If
 
@@ -119,7 +119,7 @@ Partial Public Class frmNeonFlatData
     Private Sub txtAlpha_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAlpha.KeyPress
         e.KeyChar = UCase(e.KeyChar)
 
-        If InStr("ABCDEF" & Chr(Keys.Back), e.KeyChar) = 0 Then
+        If InStr("ABCDEF" & vbBack, e.KeyChar) = 0 Then
             e.Handled = True
         End If
 
@@ -213,9 +213,9 @@ Partial Public Class frmNeonFlatData
         PlaySound("attention.wav")
         intAns = MessageBox.Show(strmsg, SystemName, MessageBoxButtons.YesNo, _
 MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
-        ' 6 is the Yes result. Any other answer counts as No, and Button2 (No) is the default, so
-        ' pressing Enter declines.
-        If intAns <> 6 Then
+        ' Any answer but Yes counts as No, and Button2 (No) is the default, so pressing Enter
+        ' declines.
+        If intAns <> Windows.Forms.DialogResult.Yes Then
             chkUseOffRestAsTransferSwitch.Checked = False
             temp1 = Asc(Mid(FlashData, 2, 1))
             ' Or then Xor clears bit &H40 of the second FlashData character whatever its state,
@@ -246,7 +246,7 @@ done:
         intResp = MessageBox.Show(strmsg, SystemName, MessageBoxButtons.YesNo, _
         MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
         ' Anything but Yes leaves the current values, and No is the default button.
-        If intResp <> 6 Then Exit Sub
+        If intResp <> Windows.Forms.DialogResult.Yes Then Exit Sub
 
 
         SetDefault()
@@ -366,7 +366,7 @@ done:
             intAns = MessageBox.Show(strmsg, SystemName, MessageBoxButtons.YesNo, _
                 MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
 
-            If intAns <> 6 Then
+            If intAns <> Windows.Forms.DialogResult.Yes Then
                 chkAntiSystemHog.Checked = False
                 temp1 = Asc(Mid(FlashData, 2, 1))
                 ' Same set-then-toggle trick clears bit &H20 of the second FlashData character,
@@ -445,7 +445,7 @@ done:
             intAns = MessageBox.Show(strmsg, SystemName, MessageBoxButtons.YesNo, _
     MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
 
-            If intAns <> 6 Then
+            If intAns <> Windows.Forms.DialogResult.Yes Then
                 chkApartment.Checked = False
                 temp1 = Asc(Mid(FlashData, 2, 1))
                 ' Same trick clears bit &H01 of the second FlashData character, e.g. &H07 becomes
@@ -570,7 +570,7 @@ done:
         strmsg = "Do You Wish To Clear ALL Function Button Numbers?"
         intResp = MessageBox.Show(strmsg, SystemName, MessageBoxButtons.YesNo, _
         MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
-        If intResp <> 6 Then GoTo Done
+        If intResp <> Windows.Forms.DialogResult.Yes Then GoTo Done
 
         VerifyFlag = False
         ConfigOnlyFlag = False

@@ -39,7 +39,7 @@ Partial Public Class frmNeonFlatData
     ''' </summary>
     Private Sub HexBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtEntryCode0.KeyPress, txtEntryCode1.KeyPress, txtEntryCode2.KeyPress, txtEntryCode3.KeyPress, txtEntryCode4.KeyPress, txtEntryCode5.KeyPress, txtFunc0.KeyPress, txtFunc1.KeyPress, txtFunc2.KeyPress, txtFunc3.KeyPress, txtFunc4.KeyPress, txtFunc5.KeyPress, txtFunc6.KeyPress, txtFunc7.KeyPress, txtFunc8.KeyPress, txtFunc9.KeyPress, txtFunc10.KeyPress, txtFunc11.KeyPress, txtFunc12.KeyPress, txtFunc13.KeyPress, txtFunc14.KeyPress, txtTradesDivertNumber.KeyPress
         e.KeyChar = UCase(e.KeyChar)
-        If InStr("1234567890ABCDEF" & Chr(Keys.Back), e.KeyChar) = 0 Then
+        If InStr("1234567890ABCDEF" & vbBack, e.KeyChar) = 0 Then
             e.Handled = True
         End If
         If e.KeyChar = "0" AndAlso Trim(sender.Text) = "" Then
@@ -51,7 +51,7 @@ Partial Public Class frmNeonFlatData
     ''' The CID code is read with NumbersOnly and the comm port by its digits.
     ''' </summary>
     Private Sub DigitBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCIDCode.KeyPress, txtCommNumber.KeyPress
-        If InStr("1234567890" & Chr(Keys.Back), e.KeyChar) = 0 Then
+        If InStr("1234567890" & vbBack, e.KeyChar) = 0 Then
             e.Handled = True
         End If
     End Sub
@@ -61,7 +61,7 @@ Partial Public Class frmNeonFlatData
     ''' each location in a saved file.
     ''' </summary>
     Private Sub txtDistributionLocation_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDistributionLocation.KeyPress
-        If e.KeyChar <> Chr(Keys.Back) AndAlso (e.KeyChar < " " Or AscW(e.KeyChar) > 126) Then
+        If e.KeyChar <> vbBack AndAlso (e.KeyChar < " " Or AscW(e.KeyChar) > 126) Then
             e.Handled = True
         End If
     End Sub

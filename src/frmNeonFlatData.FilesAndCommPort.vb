@@ -31,9 +31,8 @@ Partial Public Class frmNeonFlatData
             txt = txt & "A New File?" & cr
             PlaySound("attention.wav")
             response = MessageBox.Show(txt, SystemName, MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            ' 6 is DialogResult.Yes. Choosing to save abandons the open or merge, so the user can
-            ' save first.
-            If response = 6 Then
+            ' Choosing to save abandons the open or merge, so the user can save first.
+            If response = Windows.Forms.DialogResult.Yes Then
                 MergeFlag = False
                 Exit Sub
             End If
@@ -59,12 +58,12 @@ Partial Public Class frmNeonFlatData
             If tempdir > "" Then
                 dlgOPEN.InitialDirectory = tempdir
             End If
-            dlgOPEN.Multiselect = 0
+            dlgOPEN.Multiselect = False
             dlgOPEN.Filter = SystemName & " files|*.neon;*.zenlavo"
             dlgOPEN.FileName = LastFileName()
 
             answer = dlgOPEN.ShowDialog()
-            If answer = 1 Then
+            If answer = Windows.Forms.DialogResult.OK Then
                 nfile = dlgOPEN.FileName
                 nfile = Trim(nfile)
                 If Not IsFileNameAllowed(nfile) Then
@@ -339,7 +338,7 @@ Main:
         xcount = 0
 
         If cmdAuto.Text = "STOP Auto Open" Then
-            tmrAuto.Enabled = 0
+            tmrAuto.Enabled = False
             totalxcount = 0
             xcount = 0
             If MySerialPort1.IsOpen = False Or InStr(UCase(txtCommNumber.Text), "OPEN") = 0 Then txtCommNumber.Text = ""
@@ -372,7 +371,7 @@ Main:
             lblAutoOpenSearching.Visible = True
             cmdAuto.Enabled = True
             cmdAuto.BackColor = colorCANCEL.BackColor
-            tmrAuto.Enabled = 1
+            tmrAuto.Enabled = True
         End If
     End Sub
 
@@ -387,7 +386,7 @@ Main:
         totalxcount += 1
 
         If totalxcount > 128 Then
-            tmrAuto.Enabled = 0
+            tmrAuto.Enabled = False
             txtCommNumber.Text = "No Port Available"
             cmdAuto.Text = "Auto Open Comm"
             lblAutoOpenSearching.Visible = False
@@ -437,7 +436,7 @@ Main:
                 cmdAuto.Text = "Auto Open Comm"
                 lblAutoOpenSearching.Visible = False
 
-                tmrAuto.Enabled = 0
+                tmrAuto.Enabled = False
                 enablecontrols()
                 totalxcount = 0
                 xcount = 0
@@ -476,10 +475,10 @@ Main:
         End If
 
         If CheckCIDandAutoCorrectCID(inputData) Then
-            handshakeTimer.Enabled = 0
+            handshakeTimer.Enabled = False
             handshakeTimer.Interval = 2000
             attempts = 0
-            handshakeTimer.Enabled = 1
+            handshakeTimer.Enabled = True
             Exit Sub
         End If
 

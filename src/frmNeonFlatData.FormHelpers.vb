@@ -352,11 +352,10 @@ Partial Public Class frmNeonFlatData
                 buildString = buildString & "Do You Wish To 'SAVE' Current Data "
                 buildString = buildString & "Before You 'Get CURRENT Data FROM Panel'"
                 PlaySound("attention.wav")
-                Dim anQ As Integer = MessageBox.Show(buildString, SystemName, MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-                ' 6 is the value of DialogResult.Yes. Answering Yes stops the read so the user can
-                ' save first. No, which is the default button, carries on and overwrites the
-                ' current data.
-                If anQ = 6 Then
+                Dim answer As Integer = MessageBox.Show(buildString, SystemName, MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+                ' Answering Yes stops the read so the user can save first. No, which is the default
+                ' button, carries on and overwrites the current data.
+                If answer = Windows.Forms.DialogResult.Yes Then
                     Exit Sub
                 End If
             End If

@@ -428,7 +428,7 @@ Partial Public Class frmNeonFlatData
         ' Only digits and backspace get through. A "0" is refused whenever the box already starts
         ' with "0", wherever the caret is.
         e.KeyChar = UCase(e.KeyChar)
-        If InStr("1234567890" & Chr(8), e.KeyChar) = 0 Then
+        If InStr("1234567890" & vbBack, e.KeyChar) = 0 Then
             e.Handled = True
         End If
 
@@ -482,7 +482,7 @@ Partial Public Class frmNeonFlatData
     End Sub
     Private Sub txtConfig2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtConfig2.KeyPress
         e.KeyChar = UCase(e.KeyChar)
-        If InStr("1234567890" & Chr(8), e.KeyChar) = 0 Then
+        If InStr("1234567890" & vbBack, e.KeyChar) = 0 Then
             e.Handled = True
         End If
 
@@ -531,7 +531,7 @@ Partial Public Class frmNeonFlatData
     End Sub
     Private Sub txtConfig0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtConfig0.KeyPress
         e.KeyChar = UCase(e.KeyChar)
-        If InStr("1234567890" & Chr(8), e.KeyChar) = 0 Then
+        If InStr("1234567890" & vbBack, e.KeyChar) = 0 Then
             e.Handled = True
         End If
 
@@ -585,7 +585,7 @@ Partial Public Class frmNeonFlatData
     End Sub
     Private Sub txtConfig1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtConfig1.KeyPress
         e.KeyChar = UCase(e.KeyChar)
-        If InStr("1234567890" & Chr(8), e.KeyChar) = 0 Then
+        If InStr("1234567890" & vbBack, e.KeyChar) = 0 Then
             e.Handled = True
         End If
 
@@ -634,7 +634,7 @@ Partial Public Class frmNeonFlatData
     End Sub
     Private Sub txtConfig4_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtConfig4.KeyPress
         e.KeyChar = UCase(e.KeyChar)
-        If InStr("1234567890" & Chr(8), e.KeyChar) = 0 Then
+        If InStr("1234567890" & vbBack, e.KeyChar) = 0 Then
             e.Handled = True
         End If
 
@@ -683,7 +683,7 @@ Partial Public Class frmNeonFlatData
     End Sub
     Private Sub txtConfig7_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtConfig7.KeyPress
         e.KeyChar = UCase(e.KeyChar)
-        If InStr("1234567890" & Chr(8), e.KeyChar) = 0 Then
+        If InStr("1234567890" & vbBack, e.KeyChar) = 0 Then
             e.Handled = True
         End If
 
@@ -732,7 +732,7 @@ Partial Public Class frmNeonFlatData
     End Sub
     Private Sub txtConfig6_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtConfig6.KeyPress
         e.KeyChar = UCase(e.KeyChar)
-        If InStr("1234567890" & Chr(8), e.KeyChar) = 0 Then
+        If InStr("1234567890" & vbBack, e.KeyChar) = 0 Then
             e.Handled = True
         End If
 
