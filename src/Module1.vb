@@ -526,23 +526,23 @@ Module Module1
             If passdate2 = passdate1 OrElse count >= 5 Then Exit Do
             count = count + 1
         Loop
-        Dim passBYTEAA As Byte = 0
+        Dim timeOfYear As Byte = 0
         If Mid(passdate1, 4, 2) = "12" Then
             If Mid(passdate1, 1, 2) > "11" Then
-                passBYTEAA = 1
+                timeOfYear = 1
             End If
         End If
         If Mid(passdate1, 4, 2) = "01" Then
             If Mid(passdate1, 1, 2) < "06" Then
-                passBYTEAA = 1
+                timeOfYear = 1
             End If
         End If
         If Mid(passdate1, 4, 2) = "10" Then
             If Mid(passdate1, 1, 2) = "31" Then
-                passBYTEAA = 2
+                timeOfYear = 2
             End If
         End If
-        WhatTimeOfYearIsIt = passBYTEAA
+        WhatTimeOfYearIsIt = timeOfYear
     End Function
 
     ''' <summary>
@@ -1085,8 +1085,7 @@ Module Module1
         ' and the error path.
         On Error GoTo 1
         testforerror = ""
-        Dim passSorceFile As String = filename
-        HideFile(passSorceFile, False)
+        HideFile(filename, False)
         Dim f As System.IO.FileStream
         Dim w As Byte()
         Dim x As Long
@@ -1119,8 +1118,7 @@ Module Module1
         If My.Computer.FileSystem.FileExists(filename) Then
             Dim mydata(0) As String
             Dim inputfileread As System.IO.StreamReader
-            Dim passSorceFile As String = filename
-            inputfileread = New System.IO.StreamReader(passSorceFile, True)
+            inputfileread = New System.IO.StreamReader(filename, True)
             mydata(0) = inputfileread.ReadToEnd
             OpenFile2 = mydata(0)
             inputfileread.Close()

@@ -49,7 +49,7 @@ Partial Class frmNeonFlatData
     Friend WithEvents picTopSection As System.Windows.Forms.PictureBox
     Friend WithEvents picConfigSection As System.Windows.Forms.PictureBox
     Friend WithEvents lblBlocked As System.Windows.Forms.Label
-    Friend WithEvents lvlTradesCodesBox As System.Windows.Forms.Label
+    Friend WithEvents lblTradesCodesBox As System.Windows.Forms.Label
     Friend WithEvents pnlDoorPanelType As System.Windows.Forms.Panel
     Friend WithEvents lblSetDoorPanelType As System.Windows.Forms.Label
     Friend WithEvents radFunctional As System.Windows.Forms.RadioButton

@@ -233,7 +233,7 @@ DoCode:
 
 #End Region
 
-#Region "Aniimate timer"
+#Region "Get And Send Data"
 
     Private Sub cmdGetDataFromPanel0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGetDataFromPanel0.Click
         commandGetDataFromPanel()

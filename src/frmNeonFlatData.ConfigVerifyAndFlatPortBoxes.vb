@@ -147,7 +147,7 @@ Partial Public Class frmNeonFlatData
         PutFlatData(DistributionNumber)
         ' The message appears only when both the flat data and the location data are blank. Both
         ' checks run because the operator is And.
-        If FlatDataIsBlank() And DistribrutionLocationDataIsBlank() Then
+        If FlatDataIsBlank() And DistributionLocationDataIsBlank() Then
             PlaySound("attention.wav")
             MsgBox("There Is NO Flat Data To Clear", MsgBoxStyle.Information, SystemName)
             Exit Sub

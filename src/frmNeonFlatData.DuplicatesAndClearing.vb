@@ -394,7 +394,7 @@ Partial Public Class frmNeonFlatData
         Next GridIndex
 
     End Sub
-    Private Sub ClearDistibutionLocationText()
+    Private Sub ClearDistributionLocationText()
         txtDistributionLocation.Text = ""
     End Sub
     ''' <summary>

@@ -121,10 +121,10 @@ Partial Public Class frmNeonFlatData
                         End If
 
                         Dim tempchar As String
-                        Dim onlyvalidinternetaddresses As String
-                        onlyvalidinternetaddresses = ""
+                        Dim locationsText As String
+                        locationsText = ""
                         If p > 0 Then
-                            onlyvalidinternetaddresses = Trim(Mid(tempText, p, Len(tempText)))
+                            locationsText = Trim(Mid(tempText, p, Len(tempText)))
                         End If
 
 
@@ -132,15 +132,15 @@ Partial Public Class frmNeonFlatData
                         ' here. Empty entries still take a slot, which keeps positions. For
                         ' example, with S as the marker, "SaaaSSbbb" gives 1="aaa", 2="", 3="bbb".
                         ' Entries past 255 are dropped.
-                        p = InStr(onlyvalidinternetaddresses, DistributionLocationStartCharacter)
+                        p = InStr(locationsText, DistributionLocationStartCharacter)
                         If p <> 0 Then
                             xcount = 0
 Main:
-                            p = InStr(onlyvalidinternetaddresses, DistributionLocationStartCharacter)
+                            p = InStr(locationsText, DistributionLocationStartCharacter)
                             ntext = ""
-                            For y = p + 1 To Len(onlyvalidinternetaddresses)
-                                tempchar = Mid(onlyvalidinternetaddresses, y, 1)
-                                If y = Len(onlyvalidinternetaddresses) Then
+                            For y = p + 1 To Len(locationsText)
+                                tempchar = Mid(locationsText, y, 1)
+                                If y = Len(locationsText) Then
                                     If xcount < 255 Then
                                         xcount += 1
                                         ' On merge, an empty incoming entry leaves the existing
@@ -162,7 +162,7 @@ Main:
                                         End If
                                         ' The cut keeps the marker at position 1, so the search
                                         ' after Main finds it there.
-                                        onlyvalidinternetaddresses = Mid(onlyvalidinternetaddresses, y, Len(onlyvalidinternetaddresses))
+                                        locationsText = Mid(locationsText, y, Len(locationsText))
                                         GoTo Main
                                     End If
                                     Exit For
@@ -195,7 +195,7 @@ Main:
 
                         ' Merged data exists only in memory, so it stays marked as changed.
                         If Not MergeFlag Then
-                            DataHasChanged = 0
+                            DataHasChanged = False
                         Else
                             DataHasChanged = True
                         End If
@@ -211,7 +211,7 @@ Main:
         End If
         ' Cleared so the next Open click acts as a plain open unless Merge sets the flag again.
         MergeFlag = False
-        DefeatWarning = 0
+        DefeatWarning = False
     End Sub
 
     Private Sub cmdMerge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMerge.Click
@@ -225,11 +225,11 @@ Main:
         Dim nfile, tempdir, errmsg As String
         errmsg = ""
 
-        Dim locations, links As Integer
-        Dim fname As Byte
-        Dim totallinks As String
+        Dim location, lastLocation As Integer
+        Dim answer As Byte
+        Dim locationsText As String
 
-        totallinks = ""
+        locationsText = ""
 
         PutFlatData(DistributionNumber)
 
@@ -246,8 +246,8 @@ Main:
             dlgSAVE.FileName = LastFileName()
 
 
-            fname = dlgSAVE.ShowDialog()
-            If fname = 1 Then
+            answer = dlgSAVE.ShowDialog()
+            If answer = Windows.Forms.DialogResult.OK Then
                 nfile = dlgSAVE.FileName
                 nfile = Trim(nfile)
                 ' A trailing full stop is removed before the extension check, so "name." becomes
@@ -262,22 +262,22 @@ Main:
                 If RightString(nfile, 5) <> "." & LCase(SystemName) Then
                     nfile = nfile & "." & LCase(SystemName)
                 End If
-                totallinks = ""
-                links = 0
+                locationsText = ""
+                lastLocation = 0
                 ' Only slots up to the highest non-empty one are written. Gaps below it are saved
                 ' as bare markers, so reopening keeps the positions. Slot 0 is never written. With
                 ' no addresses, nothing is appended.
-                For locations = 255 To 0 Step -1
-                    If Trim(DistributionLocation(locations)) > "" Then
-                        links = locations
+                For location = 255 To 0 Step -1
+                    If Trim(DistributionLocation(location)) > "" Then
+                        lastLocation = location
                         Exit For
                     End If
                 Next
-                For locations = 1 To links
-                    totallinks = totallinks & DistributionLocationStartCharacter & Trim(DistributionLocation(locations))
+                For location = 1 To lastLocation
+                    locationsText = locationsText & DistributionLocationStartCharacter & Trim(DistributionLocation(location))
                 Next
                 ' Same layout the open parser expects: flash data, then notes, then addresses.
-                SaveFile(nfile, FlashData & totalnotes & totallinks, errmsg)
+                SaveFile(nfile, FlashData & totalnotes & locationsText, errmsg)
                 If errmsg > "" Then
                     PlaySound("attention.wav")
                     MsgBox(errmsg, MsgBoxStyle.Information, SystemName)
@@ -460,11 +460,11 @@ Main:
         If tmrAnimateHandshake.Enabled Then Exit Sub
         handshakeTimer.Interval = 1000
         Dim inputData As String
-        Dim localminicid As String = cmbCID.Text
-        localminicid = Trim(localminicid)
+        Dim cid4 As String = cmbCID.Text
+        cid4 = Trim(cid4)
         ' The CID sent must be four characters. Anything else is sent as "----".
-        If Len(localminicid) <> 4 Then
-            localminicid = "----"
+        If Len(cid4) <> 4 Then
+            cid4 = "----"
         End If
         inputData = ReceiveData()
         Dim i As Byte
@@ -549,7 +549,7 @@ Main:
             End If
         End If
 
-        SendData(Start_Command & "SPUT" & localminicid & End_Command)
+        SendData(Start_Command & "SPUT" & cid4 & End_Command)
 
         ' The red flashing warning starts only after more than four failed sends.
         If attempts > 4 Then

@@ -175,17 +175,17 @@ Comm1Not_OK:
         ' Load flat numbers
         PutFlatData(DistributionNumber)
 
-        Dim potIdx As Integer
+        Dim flatIndex As Integer
         Dim entries As Integer
 
         entries = 0
 
-        potIdx = 65
-        Do While potIdx <= 4143
-            If Mid$(FlashData, potIdx, 1) > Chr(0) Or Mid$(FlashData, potIdx + 1, 1) > Chr(0) Then
+        flatIndex = 65
+        Do While flatIndex <= 4143
+            If Mid$(FlashData, flatIndex, 1) > Chr(0) Or Mid$(FlashData, flatIndex + 1, 1) > Chr(0) Then
                 entries = entries + 1
             End If
-            potIdx = potIdx + 2
+            flatIndex = flatIndex + 2
         Loop
 
 
@@ -222,7 +222,7 @@ Uh_Oh_MyFault:
         Resume DoneFuncFound
     End Function
 
-    Private Function DistribrutionLocationDataIsBlank() As Boolean
+    Private Function DistributionLocationDataIsBlank() As Boolean
         '***************************************************
         'returns TRUE if no data in DistibutionLocation array
         '***************************************************
@@ -235,7 +235,7 @@ Uh_Oh_MyFault:
                 Exit For
             End If
         Next
-        DistribrutionLocationDataIsBlank = locationData
+        DistributionLocationDataIsBlank = locationData
     End Function
 
     Private Function FlatDataIsBlank() As Boolean
@@ -244,7 +244,7 @@ Uh_Oh_MyFault:
         '*************************************************************
         'bottom of FlashData variable is byte 65
         '       2 bytes per flat number
-        Dim potIdx As Integer
+        Dim flatIndex As Integer
         Dim isBlank As Boolean
 
         isBlank = True
@@ -253,8 +253,8 @@ Uh_Oh_MyFault:
         '  if both bytes of a number have 0 then equal to no flat for that position
         '     and continue looking
         ' once a nonzero character is found then exit FOR-loop 
-        For potIdx = 65 To (65 + 2048 * 2 - 1) Step 1
-            If Mid$(FlashData, potIdx, 1) > Chr(0) Then
+        For flatIndex = 65 To (65 + 2048 * 2 - 1)
+            If Mid$(FlashData, flatIndex, 1) > Chr(0) Then
                 isBlank = False
                 Exit For
             End If

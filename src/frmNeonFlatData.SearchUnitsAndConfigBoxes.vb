@@ -13,35 +13,35 @@ Partial Public Class frmNeonFlatData
             Exit Sub
         End If
 
-        Dim z2Digs, fullString As String, tn As Integer, xc As Integer, FoundIt, ee As Byte, WorkingMatchNumber As Integer, matchcount As Integer
+        Dim searchKey, fullString As String, unit As Integer, unitPort As Integer, portIndex, flash As Byte, WorkingMatchNumber As Integer, matchcount As Integer
 
         WorkingMatchNumber = 0
         ' Called with the node on screen before FlashData is scanned, so the scan sees whatever
         ' PutFlatData leaves there for that node.
         PutFlatData(DistributionNumber)
-        z2Digs = "  "
-        xc = 0
-        tn = 1
+        searchKey = "  "
+        unitPort = 0
+        unit = 1
 
         fullString = Trim(txtSearch.Text)
         ' Left-pads to four digits and turns each digit pair into one character, the same encoding
         ' AutoFill writes. Example: "57" becomes "0057", split into "00" and "57", giving the
         ' two-character key compared with each entry.
         fullString = MakeString(4 - Len(fullString), "0") & fullString
-        Dim xx2D As String = Mid$(fullString, 1, 2)
-        Dim xx2db As Byte = Convert2DigToByte(xx2D)
-        Mid$(z2Digs, 1, 1) = Chr(xx2db)
-        xx2D = Mid$(fullString, 3, 2)
-        xx2db = Convert2DigToByte(xx2D)
-        Mid$(z2Digs, 2, 1) = Chr(xx2db)
+        Dim digitPair As String = Mid$(fullString, 1, 2)
+        Dim pairByte As Byte = Convert2DigToByte(digitPair)
+        Mid$(searchKey, 1, 1) = Chr(pairByte)
+        digitPair = Mid$(fullString, 3, 2)
+        pairByte = Convert2DigToByte(digitPair)
+        Mid$(searchKey, 2, 1) = Chr(pairByte)
 
         txtSearch.Text = ""
         ' Rewrites the search box as the padded number without leading zeros ("0057" shows "57"),
         ' because that form is what the port boxes are compared with below. An all-zero entry
         ' leaves the box empty.
-        For xsp As Byte = 1 To 4
-            If Mid$(fullString, xsp, 1) > "0" Then
-                txtSearch.Text = Mid$(fullString, xsp, 4)
+        For digit As Byte = 1 To 4
+            If Mid$(fullString, digit, 1) > "0" Then
+                txtSearch.Text = Mid$(fullString, digit, 4)
                 Exit For
             End If
         Next
@@ -51,8 +51,8 @@ Partial Public Class frmNeonFlatData
         ' FlashData holds 255 nodes of 8 ports, with 2 characters per port, starting at position
         ' 65. That is 2040 entries, so the last entry starts at 4143. Node n, port p (0-7) starts
         ' at 65 + 16*(n-1) + 2*p.
-        For FLP As Integer = 65 To 4143 Step 2
-            If z2Digs = Mid$(FlashData, FLP, 2) Then
+        For flashPosition As Integer = 65 To 4143 Step 2
+            If searchKey = Mid$(FlashData, flashPosition, 2) Then
                 matchcount += 1
             End If
         Next
@@ -65,23 +65,23 @@ Partial Public Class frmNeonFlatData
             MsgBox("Multiple Matches (" & Trim(Str(matchcount)) & ")", MsgBoxStyle.Information, SystemName)
         End If
 
-        ' xc counts ports 1 to 8 within a node and tn is the node of the entry at FLP. tn moves on
-        ' every eighth entry and is held at 255.
-        For FLP As Integer = 65 To 4143 Step 2
-            If xc > 7 Then
-                xc = 0
-                If tn < 255 Then
-                    tn += 1
+        ' unitPort counts ports 1 to 8 within a node and unit is the node of the entry at
+        ' flashPosition. unit moves on every eighth entry and is held at 255.
+        For flashPosition As Integer = 65 To 4143 Step 2
+            If unitPort > 7 Then
+                unitPort = 0
+                If unit < 255 Then
+                    unit += 1
                 End If
             End If
-            xc += 1
+            unitPort += 1
 
 
-            If z2Digs = Mid$(FlashData, FLP, 2) Then
+            If searchKey = Mid$(FlashData, flashPosition, 2) Then
                 ' Redraws only when the match lies on another node, so ports left red by earlier
                 ' matches on the same node stay visible.
-                If DistributionNumber <> tn Then
-                    DistributionNumber = tn
+                If DistributionNumber <> unit Then
+                    DistributionNumber = unit
 
                     ShowFlatData(DistributionNumber)
                     Refresh()
@@ -89,23 +89,23 @@ Partial Public Class frmNeonFlatData
 
                 ' FlashData only gives the node. The port is found by comparing each port box's
                 ' text with the normalised search text.
-                For FoundIt = 0 To 7
+                For portIndex = 0 To 7
 
                     ' Each port found is left red after flashing. Skipping red ports lets a second
                     ' match on the same node land on the next matching port, not the one already
                     ' shown.
-                    If txtFlatPort(FoundIt).BackColor <> colorRED.BackColor Then
-                        If txtFlatPort(FoundIt).Text = txtSearch.Text Then
+                    If txtFlatPort(portIndex).BackColor <> colorRED.BackColor Then
+                        If txtFlatPort(portIndex).Text = txtSearch.Text Then
                             ' Six flashes between the normal and red colours, ending red with
                             ' white text.
-                            For ee = 1 To 6
-                                txtFlatPort(FoundIt).BackColor = colorTEXTBACKCOLOR.BackColor
-                                txtFlatPort(FoundIt).ForeColor = colorTEXTFORECOLOR.BackColor
-                                txtFlatPort(FoundIt).Refresh()
+                            For flash = 1 To 6
+                                txtFlatPort(portIndex).BackColor = colorTEXTBACKCOLOR.BackColor
+                                txtFlatPort(portIndex).ForeColor = colorTEXTFORECOLOR.BackColor
+                                txtFlatPort(portIndex).Refresh()
                                 delay(8)
-                                txtFlatPort(FoundIt).BackColor = colorRED.BackColor
-                                txtFlatPort(FoundIt).ForeColor = colorWHITE.BackColor
-                                txtFlatPort(FoundIt).Refresh()
+                                txtFlatPort(portIndex).BackColor = colorRED.BackColor
+                                txtFlatPort(portIndex).ForeColor = colorWHITE.BackColor
+                                txtFlatPort(portIndex).Refresh()
                                 delay(8)
                             Next
 
@@ -117,7 +117,7 @@ Partial Public Class frmNeonFlatData
                                     Exit Sub
                                 Else
                                     PlaySound("attention.wav")
-                                    Dim yn As String = "Match (" & _
+                                    Dim prompt As String = "Match (" & _
                                                           Trim(Str(WorkingMatchNumber)) & _
                                                           " Of " & _
                                                           Trim(Str(matchcount)) & _
@@ -125,13 +125,13 @@ Partial Public Class frmNeonFlatData
 
                                     ' Button2 (No) is the default, so pressing Enter stops the
                                     ' search.
-                                    Dim yn2 As Integer = MessageBox.Show(yn, _
+                                    Dim answer As Integer = MessageBox.Show(prompt, _
                                                                          SystemName, _
                                                       System.Windows.Forms.MessageBoxButtons.YesNo, _
                                                       System.Windows.Forms.MessageBoxIcon.Question, _
                                                       System.Windows.Forms.MessageBoxDefaultButton.Button2)
 
-                                    If yn2 <> DialogResult.Yes Then
+                                    If answer <> DialogResult.Yes Then
                                         Exit Sub
                                     End If
                                     ' Yes leaves the port loop and resumes the FlashData scan at
@@ -160,7 +160,7 @@ Partial Public Class frmNeonFlatData
 
             ' Reached only when no earlier entry ended the search, which includes a matchcount of
             ' 0.
-            If FLP >= 4143 Then
+            If flashPosition >= 4143 Then
                 fullString = txtSearch.Text
                 fullString = Trim(fullString)
                 PlaySound("attention.wav")
@@ -177,9 +177,9 @@ Partial Public Class frmNeonFlatData
     ''' node. It runs on into the following nodes until the end number or the last entry.
     ''' </summary>
     Private Sub cmdAutoFill_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAutoFill.Click
-        Dim xi, es, ec As Integer
-        Dim FLP As Integer, fullString As String, xs As Integer, c2D As String, xc2D As Byte
-        xs = 0
+        Dim increment, number, endNumber As Integer
+        Dim flashPosition As Integer, fullString As String, startPosition As Integer, digitPair As String, pairByte As Byte
+        startPosition = 0
 
 
         ' A node below 1 would give a start position before the port data.
@@ -189,20 +189,20 @@ Partial Public Class frmNeonFlatData
         End If
 
 
-        Dim FPI As Integer
+        Dim portIndex As Integer
 
-        For FPI = 0 To 7
-            If txtFlatPort(FPI).Text = "FFFF" Then
+        For portIndex = 0 To 7
+            If txtFlatPort(portIndex).Text = "FFFF" Then
                 ' Start position of the first FFFF port, using the same layout as the search.
                 ' Example: node 3, port 2 gives 16*2 + 65 + 4 = 101. Any found position is at
-                ' least 65, so xs = 0 means no FFFF port.
-                xs = 16 * (DistributionNumber - 1) 'data before current distribution
-                xs += 65
-                xs += (FPI * 2) 'data before current element
+                ' least 65, so startPosition = 0 means no FFFF port.
+                startPosition = 16 * (DistributionNumber - 1) 'data before current distribution
+                startPosition += 65
+                startPosition += (portIndex * 2) 'data before current element
                 Exit For
             End If
         Next
-        If xs = 0 Then
+        If startPosition = 0 Then
             PlaySound("attention.wav")
             MsgBox("Type FFFF in the port output text box" & cr & "where you would like Auto Fill to start", MsgBoxStyle.Information, SystemName)
             Exit Sub
@@ -212,42 +212,42 @@ Partial Public Class frmNeonFlatData
         ' Runs after the FFFF check and before any write, with the marker still in its box.
         PutFlatData(DistributionNumber)
 
-        xi = Val(txtIncrement.Text)
-        es = Val(txtStartNumber.Text)
-        ec = Val(txtEndNumber.Text)
+        increment = Val(txtIncrement.Text)
+        number = Val(txtStartNumber.Text)
+        endNumber = Val(txtEndNumber.Text)
 
         ' Start and end are held to 1..9999 so every written number fits the four-digit, two-pair
         ' encoding. The increment has no upper limit.
-        If es < 1 Then es = 1
-        If ec < 1 Then ec = 1
-        If xi < 1 Then xi = 1
-        If es > 9999 Then es = 9999
-        If ec > 9999 Then ec = 9999
+        If number < 1 Then number = 1
+        If endNumber < 1 Then endNumber = 1
+        If increment < 1 Then increment = 1
+        If number > 9999 Then number = 9999
+        If endNumber > 9999 Then endNumber = 9999
 
         ' Writes the clamped values back so the boxes show what is used.
-        txtIncrement.Text = Trim(Str(xi))
-        txtStartNumber.Text = Trim(Str(es))
-        txtEndNumber.Text = Trim(Str(ec))
+        txtIncrement.Text = Trim(Str(increment))
+        txtStartNumber.Text = Trim(Str(number))
+        txtEndNumber.Text = Trim(Str(endNumber))
 
-        For FLP = 65 To 4143 Step 2
-            If FLP >= xs Then
-                fullString = Str$(es)
+        For flashPosition = 65 To 4143 Step 2
+            If flashPosition >= startPosition Then
+                fullString = Str$(number)
                 fullString = Trim(fullString)
                 fullString = MakeString(4 - Len(fullString), "0") & fullString
-                c2D = Mid$(fullString, 1, 2)
-                xc2D = Convert2DigToByte(c2D)
-                Mid$(FlashData, FLP, 1) = Chr(xc2D)
-                c2D = Mid$(fullString, 3, 2)
-                xc2D = Convert2DigToByte(c2D)
-                Mid$(FlashData, FLP + 1, 1) = Chr(xc2D)
+                digitPair = Mid$(fullString, 1, 2)
+                pairByte = Convert2DigToByte(digitPair)
+                Mid$(FlashData, flashPosition, 1) = Chr(pairByte)
+                digitPair = Mid$(fullString, 3, 2)
+                pairByte = Convert2DigToByte(digitPair)
+                Mid$(FlashData, flashPosition + 1, 1) = Chr(pairByte)
                 ' The current value is written before this test, so at least one number is always
                 ' written, even when start exceeds end. Example: start 101, increment 2, end 105
-                ' writes 101, 103, 105. es only grows when es + xi is at most ec, so it never
-                ' passes 9999.
-                If es + xi > ec Then
+                ' writes 101, 103, 105. number only grows when number + increment is at most
+                ' endNumber, so it never passes 9999.
+                If number + increment > endNumber Then
                     Exit For
                 End If
-                es += xi
+                number += increment
             End If
         Next
         ' Redisplays the current node after the writes.
@@ -303,7 +303,7 @@ Partial Public Class frmNeonFlatData
         If tmrNext.Interval = 1000 Then
             ClearPortsText()
             ClearCBtext()
-            ClearDistibutionLocationText()
+            ClearDistributionLocationText()
         End If
 
 
