@@ -2,7 +2,7 @@ Partial Class frmNeonFlatData
     Inherits System.Windows.Forms.Form
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeCodeAndFunctionalLayout()
         'lstCIDencryptedcodes
         '
         Me.lstCIDencryptedcodes.Location = New System.Drawing.Point(273, 124)

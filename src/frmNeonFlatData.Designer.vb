@@ -889,9 +889,9 @@ Partial Public Class frmNeonFlatData
 		Me.lblFlatPort6.Location = New System.Drawing.Point(152, 212)
 		Me.lblFlatPort6.Name = "lblFlatPort6"
 		Me.lblFlatPort6.Size = New System.Drawing.Size(48, 16)
-		InitializeComponentPart2()
-		InitializeComponentPart3()
-		InitializeComponentPart4()
-		InitializeComponentPart5()
+		InitializePortAndConfigLayout()
+		InitializeButtonAndColourLayout()
+		InitializeCodeAndFunctionalLayout()
+		InitializePictureLayout()
 	End Sub
 End Class

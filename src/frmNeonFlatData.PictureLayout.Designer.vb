@@ -5,7 +5,7 @@ Partial Class frmNeonFlatData
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart5()
+    Private Sub InitializePictureLayout()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmNeonFlatData))
         Me.colorTEXTFORECOLOR.Name = "colorTEXTFORECOLOR"
         Me.colorTEXTFORECOLOR.Size = New System.Drawing.Size(20, 23)

@@ -8,7 +8,7 @@ Partial Public Class frmNeonFlatData
         Dim counter As Integer
         Dim temp As Byte
         Dim pad As String
-        Dim left2 As String
+        Dim digitPair As String
 
         ' Nothing is packed until the controls have been enabled, so calls made before that leave
         ' FlashData untouched.
@@ -113,12 +113,12 @@ Partial Public Class frmNeonFlatData
             ' Hex codes are left-padded to four digits, e.g. "12" becomes "0012"; the first two
             ' digits go to the first byte and the last two to the second.
             pad = MakeString((4 - Len(pad)), "0") & pad
-            left2 = Mid(pad, 1, 2)
-            temp = Convert2DigToByte(left2)
+            digitPair = Mid(pad, 1, 2)
+            temp = Convert2DigToByte(digitPair)
             Mid(FlashData, index, 1) = Chr(temp)
 
-            left2 = Mid(pad, 3, 2)
-            temp = Convert2DigToByte(left2)
+            digitPair = Mid(pad, 3, 2)
+            temp = Convert2DigToByte(digitPair)
             Mid(FlashData, index + 1, 1) = Chr(temp)
             index = index - 2
         Next
@@ -189,11 +189,11 @@ Partial Public Class frmNeonFlatData
         pad = txtTrans.Text
         pad = AllowValidHex(pad)
         pad = MakeString((4 - Len(pad)), "0") & pad
-        left2 = Mid(pad, 1, 2)
-        temp = Convert2DigToByte(left2)
+        digitPair = Mid(pad, 1, 2)
+        temp = Convert2DigToByte(digitPair)
         Mid(FlashData, index, 1) = Chr(temp)
-        left2 = Mid(pad, 3, 2)
-        temp = Convert2DigToByte(left2)
+        digitPair = Mid(pad, 3, 2)
+        temp = Convert2DigToByte(digitPair)
         Mid(FlashData, index + 1, 1) = Chr(temp)
 
         index = 33
@@ -201,11 +201,11 @@ Partial Public Class frmNeonFlatData
             pad = txtFunc(counter).Text
             pad = AllowValidHex(pad)
             pad = MakeString((4 - Len(pad)), "0") & pad
-            left2 = Mid(pad, 1, 2)
-            temp = Convert2DigToByte(left2)
+            digitPair = Mid(pad, 1, 2)
+            temp = Convert2DigToByte(digitPair)
             Mid(FlashData, index, 1) = Chr(temp)
-            left2 = Mid(pad, 3, 2)
-            temp = Convert2DigToByte(left2)
+            digitPair = Mid(pad, 3, 2)
+            temp = Convert2DigToByte(digitPair)
             Mid(FlashData, index + 1, 1) = Chr(temp)
             index = index + 2
         Next
@@ -214,11 +214,11 @@ Partial Public Class frmNeonFlatData
         pad = txtTradesDivertNumber.Text
         pad = AllowValidHex(pad)
         pad = MakeString((4 - Len(pad)), "0") & pad
-        left2 = Mid(pad, 1, 2)
-        temp = Convert2DigToByte(left2)
+        digitPair = Mid(pad, 1, 2)
+        temp = Convert2DigToByte(digitPair)
         Mid(FlashData, index, 1) = Chr(temp)
-        left2 = Mid(pad, 3, 2)
-        temp = Convert2DigToByte(left2)
+        digitPair = Mid(pad, 3, 2)
+        temp = Convert2DigToByte(digitPair)
         Mid(FlashData, index + 1, 1) = Chr(temp)
 
 
@@ -233,11 +233,11 @@ Partial Public Class frmNeonFlatData
             pad = txtFlatPort(counter).Text
             pad = AllowValidHex(pad)
             pad = MakeString((4 - Len(pad)), "0") & pad
-            left2 = Mid(pad, 1, 2)
-            temp = Convert2DigToByte(left2)
+            digitPair = Mid(pad, 1, 2)
+            temp = Convert2DigToByte(digitPair)
             Mid(FlashData, index, 1) = Chr(temp)
-            left2 = Mid(pad, 3, 2)
-            temp = Convert2DigToByte(left2)
+            digitPair = Mid(pad, 3, 2)
+            temp = Convert2DigToByte(digitPair)
             Mid(FlashData, index + 1, 1) = Chr(temp)
             index = index + 2
         Next

@@ -17,7 +17,7 @@ Partial Public Class frmNeonFlatData
         Dim i As Byte
         Dim bytevalue As Byte
         Dim index As Integer = 0
-        Dim lookAhead As String
+        Dim portLabel As String
         Dim Temp1 As String
         Dim Temp2 As String
         Dim bytevalue1, bytevalue2 As Byte
@@ -76,10 +76,10 @@ Partial Public Class frmNeonFlatData
 
 
             ' Label shows the port zero-padded to four digits, so port 9 reads "(0009)".
-            lookAhead = Trim(Str(port))
-            lookAhead = MakeString(4 - Len(lookAhead), "0") & lookAhead
-            lookAhead = "(" & lookAhead & ")"
-            lblPort(j).Text = lookAhead
+            portLabel = Trim(Str(port))
+            portLabel = MakeString(4 - Len(portLabel), "0") & portLabel
+            portLabel = "(" & portLabel & ")"
+            lblPort(j).Text = portLabel
             port = port + 1
             index = index + 2
 
