@@ -224,7 +224,7 @@ Uh_Oh_MyFault:
 
     Private Function DistributionLocationDataIsBlank() As Boolean
         '***************************************************
-        'returns TRUE if no data in DistibutionLocation array
+        'returns TRUE if no data in DistributionLocation array
         '***************************************************
         Dim Idx As Integer
         Dim locationData As Boolean
